@@ -132,7 +132,7 @@ Public Class dlgSetup
         _processes_must_not_be_running.AddRange(_temp_item)
 
         'Allocate new application item with values from screen
-        Dim _app As New App(_target, _parameters, _workingdirectory, _run_minimized,
+        Dim _app As New App(_target, _workingdirectory, _parameters, _run_minimized,
                            _processes_must_be_running, _processes_must_not_be_running)
 
         'Update or add entry in list of applications
@@ -157,9 +157,15 @@ Public Class dlgSetup
         SortMode = Not SortMode
     End Sub
 
-    Private Sub chkAlwaysOnTop_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub chkAlwaysOnTop_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkAlwaysOnTop.CheckedChanged
         If Not FormLoading Then
             AlwaysOnTop = chkAlwaysOnTop.Checked
+        End If
+    End Sub
+
+    Private Sub chkCheckVersion_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles chkCheckVersion.CheckedChanged
+        If Not FormLoading Then
+            CheckVersion = chkCheckVersion.Checked
         End If
     End Sub
 
@@ -286,7 +292,7 @@ Public Class dlgSetup
 
     End Sub
 
-    Private Sub udMaxApps_ValueChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub udMaxApps_ValueChanged(sender As System.Object, e As System.EventArgs) Handles udMaxApps.ValueChanged
         If Not FormLoading Then
             MaxAppsPerRow = Convert.ToInt32(udMaxApps.Value)
         End If

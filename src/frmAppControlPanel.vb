@@ -82,7 +82,8 @@ Public Class frmAppControlPanel
 
     ' For moving window without a standard window borders
     Private Sub frmAppControlPanel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown, tsMain.MouseDown
-        If e.Button = Windows.Forms.MouseButtons.Left Then
+        ' A press on a tool strip item is left to the item, as Windows Forms does, so its Click still comes.
+        If e.Button = Windows.Forms.MouseButtons.Left AndAlso tsMain.GetItemAt(e.Location) Is Nothing Then
             ' Capture keeps MouseMove arriving while the cursor runs ahead of the form.
             Me.Capture = True
             m_DragStart = New Point(e.Location.X, e.Location.Y)

@@ -119,6 +119,7 @@ Public Class frmSetupApp
         Set(value As Byte)
             propNewBtnNr = value
             FormatCopyMovePanel()
+            udNewButton_ValueChanged(Me, EventArgs.Empty)
         End Set
         Get
             Return propNewBtnNr

@@ -187,6 +187,7 @@ Module modCommon
     Public Const MOUSE_POINTER_HOURGLASS As Short = 11
     Public Const MOUSE_POINTER_NO_DROP As Short = 12
     Public AbortProgram As Boolean = False, ExitInProgress As Boolean = False
+    Public ASCII(127) As String
     ' -- Declares
     Public Declare Sub Sleep Lib "Kernel32" (ByVal dwMilliseconds As Integer)
     Public Declare Function GetNTuserName Lib "advapi32.dll" Alias "GetUserNameA" (ByVal lpBuffer As String, ByRef nSize As Integer) As Integer
@@ -786,6 +787,13 @@ Module modCommon
         End
 
     End Sub
+    Public Sub InitASCII()
+        ' ----- Fill the table of the 128 ASCII characters
+        For n As Integer = 0 To 127
+            ASCII(n) = Chr(n)
+        Next
+
+    End Sub
     ''' <summary>
     ''' Each entry is appended to the log file. The header is underlined with dashes of the same
     ''' length and the entry is closed with a row of equals signs.
@@ -826,12 +834,12 @@ Module modCommon
         Dim StopTime As Double, CurrTime As Double, tDate As Double
 
         tDate = Today.ToOADate
-        CurrTime = Timer
+        CurrTime = DateAndTime.Timer
         ' If midnight passed between reading Today and Timer, both are read again so the day and
         ' the seconds belong to the same date.
         If Date.FromOADate(tDate).CompareTo(Today) <> 0 Then
             tDate = Today.ToOADate
-            CurrTime = Timer
+            CurrTime = DateAndTime.Timer
         End If
 
         ' OADate counts days, and Timer counts seconds since midnight, so seconds are divided by
@@ -841,7 +849,7 @@ Module modCommon
         StopTime = tDate + (CurrTime + dt) / 86400.0#
 
         ' This is a busy wait. With EventsOK False, the UI does not respond until the delay ends.
-        While Date.FromOADate(Today.ToOADate + Timer / 86400.0#) < Date.FromOADate(StopTime)
+        While Date.FromOADate(Today.ToOADate + DateAndTime.Timer / 86400.0#) < Date.FromOADate(StopTime)
             ' ----- Let other processes run
             If EventsOK Then Application.DoEvents()
         End While
