@@ -21,7 +21,7 @@ Public Class frmSplash
 		Else
 			' The start goes on at once, so the screen is painted now.
 			Me.Show()
-			Me.Refresh()
+			Application.DoEvents()
 		End If
 	End Sub
 
