@@ -23,6 +23,9 @@ Module modButtons
 
     Public Buttons(19) As ButtonData
 
+    ' The fields of one button in the data file, in the order LoadButtonData and WriteButtonsDataFile use
+    Private ReadOnly FieldNames() As String = {"ButtonLabel", "FileName", "WorkingDirectory", "Parameters", "StartMinimized", "MustBeRunning", "MustNotBeRunning"}
+
     Public ReadOnly Property ButtonFileName() As String
         ' ----- The buttons data file in the data folder
         Get
@@ -87,22 +90,21 @@ Module modButtons
     End Function
     Friend Function LoadButtonData(Optional ByRef ErrMsg As String = "") As Boolean
         ' ----- Read all twenty buttons from the data file
-        Dim ds As DataSet = Nothing, Key As String, Value As String = ""
+        Dim ds As DataSet = Nothing, Values(6) As String
 
         If LoadXMLdata(ButtonFileName, ds, , ErrMsg) = False Then Return False
 
         For n As Integer = 0 To 19
-            Key = "Button" & Format(n, "00") & "."
-            If GetDataSetValue(ds, "Buttons", "ParameterName", Key & "ButtonLabel", "ParameterValue", Buttons(n).ButtonLabel, , ErrMsg) = False Then Return False
-            If GetDataSetValue(ds, "Buttons", "ParameterName", Key & "FileName", "ParameterValue", Buttons(n).FileName, , ErrMsg) = False Then Return False
-            If GetDataSetValue(ds, "Buttons", "ParameterName", Key & "WorkingDirectory", "ParameterValue", Buttons(n).WorkingDirectory, , ErrMsg) = False Then Return False
-            If GetDataSetValue(ds, "Buttons", "ParameterName", Key & "Parameters", "ParameterValue", Buttons(n).Parameters, , ErrMsg) = False Then Return False
-            If GetDataSetValue(ds, "Buttons", "ParameterName", Key & "StartMinimized", "ParameterValue", Value, , ErrMsg) = False Then Return False
-            Buttons(n).StartMinimized = IsTrue(Value)
-            If GetDataSetValue(ds, "Buttons", "ParameterName", Key & "MustBeRunning", "ParameterValue", Value, , ErrMsg) = False Then Return False
-            Buttons(n).MustBeRunning = FormatProcessListForStorage(Value)
-            If GetDataSetValue(ds, "Buttons", "ParameterName", Key & "MustNotBeRunning", "ParameterValue", Value, , ErrMsg) = False Then Return False
-            Buttons(n).MustNotBeRunning = FormatProcessListForStorage(Value)
+            For f As Integer = 0 To 6
+                If GetDataSetValue(ds, "Buttons", "ParameterName", "Button" & Format(n, "00") & "." & FieldNames(f), "ParameterValue", Values(f), , ErrMsg) = False Then Return False
+            Next
+            Buttons(n).ButtonLabel = Values(0)
+            Buttons(n).FileName = Values(1)
+            Buttons(n).WorkingDirectory = Values(2)
+            Buttons(n).Parameters = Values(3)
+            Buttons(n).StartMinimized = IsTrue(Values(4))
+            Buttons(n).MustBeRunning = FormatProcessListForStorage(Values(5))
+            Buttons(n).MustNotBeRunning = FormatProcessListForStorage(Values(6))
         Next
 
         Return True
@@ -120,20 +122,16 @@ Module modButtons
     Private Function WriteButtonsDataFile(ByVal FileName As String, ByVal Data() As ButtonData, ByRef ErrMsg As String) As Boolean
         ' ----- Build the buttons data set and save it as XML
         Dim ds As New DataSet("ButtonData"), dt As DataTable = ds.Tables.Add("Buttons")
-        Dim Key As String, Fields(,) As String
+        Dim Values() As String
 
         If AddDataColumn(dt, "ParameterName", False, "", ErrMsg) = False Then Return False
         If AddDataColumn(dt, "ParameterValue", False, "", ErrMsg) = False Then Return False
 
         For n As Integer = 0 To 19
-            Key = "Button" & Format(n, "00") & "."
-            Fields = {{"ButtonLabel", Data(n).ButtonLabel}, {"FileName", Data(n).FileName}, _
-                      {"WorkingDirectory", Data(n).WorkingDirectory}, {"Parameters", Data(n).Parameters}, _
-                      {"StartMinimized", CStr(Data(n).StartMinimized)}, _
-                      {"MustBeRunning", FormatProcessListForDisplay(Data(n).MustBeRunning)}, _
-                      {"MustNotBeRunning", FormatProcessListForDisplay(Data(n).MustNotBeRunning)}}
+            Values = {Data(n).ButtonLabel, Data(n).FileName, Data(n).WorkingDirectory, Data(n).Parameters, CStr(Data(n).StartMinimized), _
+                      FormatProcessListForDisplay(Data(n).MustBeRunning), FormatProcessListForDisplay(Data(n).MustNotBeRunning)}
             For f As Integer = 0 To 6
-                If SetDataSetValue(ds, "Buttons", "ParameterName", Key & Fields(f, 0), "ParameterValue", Fields(f, 1), ErrMsg) = False Then Return False
+                If SetDataSetValue(ds, "Buttons", "ParameterName", "Button" & Format(n, "00") & "." & FieldNames(f), "ParameterValue", Values(f), ErrMsg) = False Then Return False
             Next
         Next
 
