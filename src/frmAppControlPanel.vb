@@ -25,6 +25,9 @@ Public Class frmAppControlPanel
         My.Settings.WindowPosition = Me.Location
         My.Settings.Save()
 
+        ' Mono's NotifyIcon is not added to Me.components, so it is not disposed with the form
+        SysTrayIcon.Dispose()
+
     End Sub
 
     Private Sub frmAppControlPanel_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
@@ -236,6 +239,9 @@ Public Class frmAppControlPanel
         End Try
 
         Application.DoEvents()                                  ' Allow pending events
+        ' An Exit handled by DoEvents has closed the panel, and Mono's DoEvents swallows the
+        ' message that ends Application.Run, so the program ends here instead.
+        If Me.IsDisposed Then End
         tmrMain.Enabled = True                                  ' Restart the timer
     End Sub
 

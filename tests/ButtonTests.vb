@@ -178,7 +178,7 @@ Public Class ButtonTests
 
         Click.Invoke(Panel, {Panel.btnApp05, LeftClick})
         Assert.True(WaitForRunning(False, objProcess))
-        PanelTests.ClosePanel(Panel)
+        Panel.Close()
     End Sub
 
 End Class

@@ -19,15 +19,6 @@ Public Class PanelTests
         Return Panel
     End Function
 
-    ''' <summary>
-    ''' Mono's NotifyIcon leaves the form's container out, so the tray icon is disposed here, or
-    ''' its finalizer stalls the test run's end.
-    ''' </summary>
-    Friend Shared Sub ClosePanel(ByVal Panel As frmAppControlPanel)
-        Panel.SysTrayIcon.Dispose()
-        Panel.Close()
-    End Sub
-
     <Fact>
     Public Sub StartCreatesTheDataFileAndLabelsTheButtonsFromIt()
         InitializeProgramInfo(2)
@@ -37,7 +28,7 @@ Public Class PanelTests
         Assert.True(IO.Directory.Exists(MyDataPath))
         Assert.True(IO.File.Exists(ButtonFileName))
         Assert.Equal("AppControlPanel v" & GetProgramVersion(1) & " by FENVEVIK", Panel.tslblTitle.Text)
-        ClosePanel(Panel)
+        Panel.Close()
 
         For n As Integer = 0 To 19
             Buttons(n).ButtonLabel = "Label " & n
@@ -51,7 +42,19 @@ Public Class PanelTests
         For n As Integer = 0 To 19
             Assert.Equal("Label " & n, Panel.Controls.Find("btnApp" & Format(n, "00"), True)(0).Text)
         Next
-        ClosePanel(Panel)
+        Panel.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ExitKeepsThePositionAndRemovesTheTrayIcon()
+        Dim Panel As frmAppControlPanel = OpenPanel()
+        Dim IconDisposed As Boolean = False
+        AddHandler Panel.SysTrayIcon.Disposed, Sub() IconDisposed = True
+
+        Panel.Location = New Point(120, 240)
+        Panel.tsbtnExit.PerformClick()
+        Assert.Equal(New Point(120, 240), Global.AppControlPanel.My.Settings.WindowPosition)
+        Assert.True(IconDisposed)
     End Sub
 
     <Fact>
