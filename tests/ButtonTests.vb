@@ -164,6 +164,30 @@ Public Class ButtonTests
     End Sub
 
     <Fact>
+    Public Sub TickColoursUnusedRunningMissingAndReadyButtons()
+        Dim Panel As frmAppControlPanel = PanelTests.OpenPanel()
+        Dim Running As Process = Process.Start(Sleeper, "30")
+        Try
+            For n As Integer = 0 To 19
+                ClearButton(Buttons(n))
+            Next
+            Buttons(1) = NewButton("Running", Sleeper)
+            Buttons(2) = NewButton("Missing", "/no/such/program")
+            Buttons(3) = NewButton("Ready", "/bin/sh")
+            Assert.True(WaitForRunning(True, Nothing))
+
+            GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Panel.tmrMain, {EventArgs.Empty})
+            Assert.Equal(Color.LightGray, Panel.btnApp00.BackColor)
+            Assert.Equal(Color.LightGreen, Panel.btnApp01.BackColor)
+            Assert.Equal(Color.Pink, Panel.btnApp02.BackColor)
+            Assert.Equal(Color.WhiteSmoke, Panel.btnApp03.BackColor)
+        Finally
+            Running.Kill()
+            Panel.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LeftClickStartsTheProgramAndASecondClickEndsIt()
         Dim Panel As frmAppControlPanel = PanelTests.OpenPanel()
         Buttons(5) = NewButton("Sleeper", Sleeper)
