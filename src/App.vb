@@ -31,6 +31,7 @@ Public Class App
         TargetName = Path.GetFileNameWithoutExtension(Target)
         Dim ico As Icon = Drawing.Icon.ExtractAssociatedIcon(Target)
         IconImage = ico.ToBitmap()
+        ico.Dispose()
     End Sub
 
     Private Sub ParseAppString(_appstr As String)

@@ -136,9 +136,10 @@ Public Class dlgSetup
                            _processes_must_be_running, _processes_must_not_be_running)
 
         'Update or add entry in list of applications
-        Dim index As Integer = GetAppIndexByName(Apps, _app.TargetName)
-        ' Entries are matched by TargetName, so saving an app with an existing target name
-        ' replaces that entry instead of adding a second one.
+        ' An app opened from the list replaces its own entry, even with a new target. A new one is
+        ' matched by TargetName, so saving it with an existing target name replaces that entry
+        ' instead of adding a second one.
+        Dim index As Integer = If(lstApps.SelectedIndex > 0, lstApps.SelectedIndex - 1, GetAppIndexByName(Apps, _app.TargetName))
         If index = -1 Then
             'App is new, add it to list
             Apps.Add(_app)
@@ -202,10 +203,11 @@ Public Class dlgSetup
             'Graphically sort the items
             _point = lstApps.PointToClient(New System.Drawing.Point(e.X, e.Y))
             ' The drop point arrives in screen coordinates, so it is converted to list coordinates
-            ' first. Dropping below the last item gives -1, which moves the item to the end.
+            ' first. Dropping below the last item gives -1, which moves the item to the end. A drop
+            ' on row 0, the "-- Add New --" entry, moves nothing.
             Dim newIndex As Integer = lstApps.IndexFromPoint(_point)
             If (newIndex = -1) Then newIndex = lstApps.Items.Count - 1
-            If (dragIndex >= 0 AndAlso newIndex >= 0 AndAlso dragIndex <> newIndex) Then
+            If (dragIndex >= 0 AndAlso newIndex > 0 AndAlso dragIndex <> newIndex) Then
                 lstApps.Items.RemoveAt(dragIndex)
                 lstApps.Items.Insert(newIndex, dragItem)
             End If

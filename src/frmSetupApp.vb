@@ -7,7 +7,7 @@ Public Class frmSetupApp
     Dim propNewBtnNr As Byte
     Dim propBtnNr As Byte
 
-    Private Sub frmSetupApp_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmSetupApp_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
 
         ' 255 means no target is chosen yet. It matches none of the buttons 0 to 19, so none is
         ' highlighted, and the heading leaves out the target.

@@ -43,10 +43,10 @@ Module modCheckVersion
                           vbNewLine &
                           "v" & MyInfo.Version & " is currently installed." & vbNewLine & Ln(0) & " is available." & vbNewLine & vbNewLine &
                           "Do you want to download & install the new version?",
-                          MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.Critical,
+                          MsgBoxStyle.Question Or MsgBoxStyle.YesNo,
                           "NEW VERSION AVAILABLE!") = MsgBoxResult.Yes Then
                     ' --- Now, download the setup file, overwriting any existing copy.
-                    My.Computer.Network.DownloadFile(strZipURL, strZipPath, "", "", True, 500, True)
+                    My.Computer.Network.DownloadFile(strZipURL, strZipPath, "", "", True, 5000, True)
                     ' --- Execute the new setup file and end this instance of the application.
                     Process.Start(strZipPath)
                     End
@@ -96,9 +96,10 @@ Module modCheckVersion
         Dim request As WebRequest = WebRequest.Create(url)
         request.Method = "HEAD"
         Try
-            Dim response As HttpWebResponse = request.GetResponse
-            If response.StatusCode.ToString = "OK" Then Return True
-            Return False
+            Using response As HttpWebResponse = request.GetResponse
+                If response.StatusCode.ToString = "OK" Then Return True
+                Return False
+            End Using
         Catch
             Return False
         End Try

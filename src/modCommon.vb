@@ -310,7 +310,9 @@ Module modCommon
                     Case "0" To "9"
                         base_N_int_value = CType(Val(curChar), Short)
                     Case "A" To "Z"
-                        base_N_int_value = CType(Asc(curChar) - 65 + 10, Short)
+                        base_N_int_value = CType(Asc(UCase(curChar)) - 65 + 10, Short)
+                    Case Else
+                        base_N_int_value = N
                 End Select
 
                 If base_N_int_value > (N - 1) Then
@@ -478,33 +480,34 @@ Module modCommon
                 ' Units are tagged longest spelling first (YEARS before YEAR before Y), so a short
                 ' token does not split a longer one. Each unit becomes "number,interval|". For
                 ' example, "2D3H" becomes "2,d|3,h|". The interval letters are the ones DateAdd
-                ' accepts.
-                TimeStr = Replace(TimeStr, " ", "")
+                ' accepts. The text is put in capitals and the one-letter units match capitals
+                ' only, so they leave the interval letters already put in alone.
+                TimeStr = UCase(Replace(TimeStr, " ", ""))
                 TimeStr = Replace(TimeStr, "YEARS", ",yyyy|")
                 TimeStr = Replace(TimeStr, "YEAR", ",yyyy|")
                 TimeStr = Replace(TimeStr, "YR", ",yyyy|")
-                TimeStr = Replace(TimeStr, "Y", ",yyyy|")
+                TimeStr = Replace(TimeStr, "Y", ",yyyy|", , , CompareMethod.Binary)
                 TimeStr = Replace(TimeStr, "MONTHS", ",m|")
                 TimeStr = Replace(TimeStr, "MONTH", ",m|")
                 TimeStr = Replace(TimeStr, "MON", ",m|")
                 TimeStr = Replace(TimeStr, "DAYS", ",d|")
                 TimeStr = Replace(TimeStr, "DAY", ",d|")
-                TimeStr = Replace(TimeStr, "D", ",d|")
+                TimeStr = Replace(TimeStr, "D", ",d|", , , CompareMethod.Binary)
                 TimeStr = Replace(TimeStr, "HOURS", ",h|")
                 TimeStr = Replace(TimeStr, "HOUR", ",h|")
                 TimeStr = Replace(TimeStr, "HRS", ",h|")
                 TimeStr = Replace(TimeStr, "HR", ",h|")
-                TimeStr = Replace(TimeStr, "H", ",h|")
+                TimeStr = Replace(TimeStr, "H", ",h|", , , CompareMethod.Binary)
                 TimeStr = Replace(TimeStr, "MINUTES", ",n|")
                 TimeStr = Replace(TimeStr, "MINUTE", ",n|")
                 TimeStr = Replace(TimeStr, "MINS", ",n|")
                 TimeStr = Replace(TimeStr, "MIN", ",n|")
-                TimeStr = Replace(TimeStr, "M", ",n|")
+                TimeStr = Replace(TimeStr, "M", ",n|", , , CompareMethod.Binary)
                 TimeStr = Replace(TimeStr, "SECONDS", ",s|")
                 TimeStr = Replace(TimeStr, "SECOND", ",s|")
                 TimeStr = Replace(TimeStr, "SECS", ",s|")
                 TimeStr = Replace(TimeStr, "SEC", ",s|")
-                TimeStr = Replace(TimeStr, "S", ",s|")
+                TimeStr = Replace(TimeStr, "S", ",s|", , , CompareMethod.Binary)
                 ' Drop trailing separators so Split does not produce an empty last element, which
                 ' has no ",interval" part.
                 While Right$(TimeStr, 1) = "|"
@@ -700,13 +703,14 @@ Module modCommon
         ' ----- See if a given website is available (sites such as Google typically don't return a zero-length buffer)
         Try
             Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(WebURL)
-            Dim response As System.Net.WebResponse = request.GetResponse
-            ' ContentLength is -1 when the server sends no length, so only an explicit zero length
-            ' counts as unavailable.
-            If response.ContentLength = 0 Then
-                ErrMsg = "Website returned zero bytes."
-                Return False
-            End If
+            Using response As System.Net.WebResponse = request.GetResponse
+                ' ContentLength is -1 when the server sends no length, so only an explicit zero length
+                ' counts as unavailable.
+                If response.ContentLength = 0 Then
+                    ErrMsg = "Website returned zero bytes."
+                    Return False
+                End If
+            End Using
 
             Return True
         Catch ex As Exception
@@ -776,11 +780,11 @@ Module modCommon
     Public Sub ExitProgram(Optional ByVal SaveSettings As Boolean = False)
         ' ----- Exit the program
         ExitInProgress = True
-        ' Closing a form removes it from OpenForms, so index 0 is always the next form. The loop
-        ' ends only when every form has actually closed.
-        Do While Application.OpenForms.Count > 0
-            Application.OpenForms(0).Close()
-        Loop
+        ' Each open form is asked once, from the last opened. One that stays open, as a form that
+        ' cancels its closing does, is ended by End below.
+        For n As Integer = Application.OpenForms.Count - 1 To 0 Step -1
+            Application.OpenForms(n).Close()
+        Next
         ' Settings are saved after the forms close, so changes made in their closing handlers are
         ' included. End then stops the process at once.
         If SaveSettings Then My.Settings.Save()
@@ -806,7 +810,7 @@ Module modCommon
         strLine = tStr.Length
         tStr = tStr & vbCrLf & StrDup(strLine, "-") & vbCrLf & _
                         "Source:  " & ex.Source & vbCrLf & _
-                        "Method:  " & ex.TargetSite.ToString & vbCrLf & _
+                        "Method:  " & ex.TargetSite?.ToString & vbCrLf & _
                         "Type:  " & ex.GetType().ToString & vbCrLf & vbCrLf & _
                         "Message:  " & ex.Message & vbCrLf & vbCrLf & _
                         "StackTrace" & vbCrLf & "----------" & vbCrLf & ex.StackTrace & vbCrLf & vbCrLf & _

@@ -174,7 +174,7 @@ Module modData
 
             End If
 
-            If IsDBNull(DataRows(0)("ParameterValue")) Then
+            If IsDBNull(DataRows(0)(strValueColumn)) Then
                 'no value found, return default if specified
                 If IsNothing(strDefault) Then
                     'null Data value and no default value specified, notify of error

@@ -27,8 +27,6 @@ Public Class ButtonTests
         Dim Setup As New frmSetupApp
         Setup.ButtonNumber = BtnNr
         Setup.Show()
-        ' No target yet, as the window's Activated sets it
-        Setup.NewButtonNumber = 255
         Return Setup
     End Function
 
@@ -73,6 +71,13 @@ Public Class ButtonTests
             Assert.Equal({"first" & n, "second"}, Buttons(n).MustBeRunning)
             Assert.Equal({"other" & n}, Buttons(n).MustNotBeRunning)
         Next
+
+        ' A value column of another name is read as itself, in a table with no ParameterValue
+        Dim ds As New Data.DataSet, Value As String = ""
+        ds.Tables.Add("T").Columns.AddRange({New Data.DataColumn("Name"), New Data.DataColumn("Value")})
+        ds.Tables("T").Rows.Add("a", "1")
+        Assert.True(GetDataSetValue(ds, "T", "Name", "a", "Value", Value, "default"))
+        Assert.Equal("1", Value)
     End Sub
 
     <Fact>
