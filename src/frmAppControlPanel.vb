@@ -301,7 +301,7 @@ Public Class frmAppControlPanel
 
             ' Set icon menu
             Dim SysTrayIconMenu As New ContextMenu()
-            SysTrayIconMenu.MenuItems.AddRange(CType(Menu, MenuItem()))
+            SysTrayIconMenu.MenuItems.AddRange(Menu)
 
             ' Let tray icon display (adjust ToolTip Text)
             Me.SysTrayIcon = New System.Windows.Forms.NotifyIcon(Me.components)

@@ -291,12 +291,12 @@ Module modCommon
     ''' </summary>
     Friend Function FromBaseN(ByRef BaseN As String, ByRef N As Short) As String
         ' ----- Convert a string in base-N to base-10
-        Dim curChar As String, Base10 As String = CType(-1, String), value As Integer
+        Dim curChar As String, Base10 As String = "-1", value As Integer
         Dim base_N_int_value As Short, startOK As Boolean = False
         Dim digits As String
 
         If (N < 2) Or (N > 36) Then
-            Base10 = CType(-1, String)
+            Base10 = "-1"
         Else
             digits = BaseN
             value = 0
@@ -316,7 +316,7 @@ Module modCommon
                 End Select
 
                 If base_N_int_value > (N - 1) Then
-                    Base10 = CType(-1, String)
+                    Base10 = "-1"
                     startOK = False
                 Else
                     ' Multiply the previous value by N and add the current value
@@ -683,10 +683,10 @@ Module modCommon
             Select Case base_N_digit
                 Case 0 To 9
                     ' This is a digit
-                    temp = Chr(CInt(Asc("0") + CInt(base_N_digit)))
+                    temp = Chr(Asc("0") + base_N_digit)
                 Case Else
                     ' This is a letter
-                    temp = Chr(CInt(Asc("A") + CInt(base_N_digit) - CInt(10)))
+                    temp = Chr(Asc("A") + base_N_digit - 10)
             End Select
 
             ' Add the digit character to the result
