@@ -63,7 +63,6 @@ Public Class ProgramInformation
     Public ReadOnly Property GUID As String
         Get
             Dim assembly = System.Reflection.Assembly.GetExecutingAssembly
-            Dim g As System.Guid = Nothing
             Dim attr As System.Runtime.InteropServices.GuidAttribute = DirectCast(Attribute.GetCustomAttribute(assembly, GetType(System.Runtime.InteropServices.GuidAttribute)), System.Runtime.InteropServices.GuidAttribute)
             Return "{" & attr.Value.ToLower & "}"
         End Get

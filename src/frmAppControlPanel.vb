@@ -89,7 +89,7 @@ Public Class frmAppControlPanel
         If e.Button = Windows.Forms.MouseButtons.Left AndAlso tsMain.GetItemAt(e.Location) Is Nothing Then
             ' Capture keeps MouseMove arriving while the cursor runs ahead of the form.
             Me.Capture = True
-            m_DragStart = New Point(e.Location.X, e.Location.Y)
+            m_DragStart = e.Location
             m_Dragging = True
         End If
     End Sub
@@ -144,7 +144,7 @@ Public Class frmAppControlPanel
 
         ' The index comes from the control name, not its Tag, because both rows carry Tags 0
         ' to 9. For example "btnApp17" becomes "17", which gives 17.
-        Dim BtnNr As Byte = CByte(Val((Replace(sender.name, "btnApp", ""))))
+        Dim BtnNr As Byte = CByte(Val(Replace(sender.name, "btnApp", "")))
 
         Select Case e.Button                                ' Test for which button pressed
             Case Windows.Forms.MouseButtons.Left            ' Launch the application
@@ -323,7 +323,7 @@ Public Class frmAppControlPanel
     Private Sub SetButtonColor(ByVal BtnNr As Integer, ByVal ButtonColor As Color)
         ' Format pads the index to two digits, so 7 finds "btnApp07". An index outside 0 to 19
         ' finds nothing, and cmds(0) then throws.
-        Dim cmds As Control() = Me.Controls.Find("btnApp" & (Format(BtnNr, "00")), True)
+        Dim cmds As Control() = Me.Controls.Find("btnApp" & Format(BtnNr, "00"), True)
 
         cmds(0).BackColor = ButtonColor
     End Sub
@@ -331,7 +331,7 @@ Public Class frmAppControlPanel
     ' Set button label and information
     Private Sub SetButtonLabel(ByVal BtnNr As Integer, ByVal strLabel As String)
         ' Same lookup as SetButtonColor; the index must be 0 to 19 or cmds(0) throws.
-        Dim cmds As Control() = Me.Controls.Find("btnApp" & (Format(BtnNr, "00")), True)
+        Dim cmds As Control() = Me.Controls.Find("btnApp" & Format(BtnNr, "00"), True)
 
         cmds(0).Text = strLabel
     End Sub

@@ -334,14 +334,14 @@ Module modCommon
     End Function
     Friend Function GetActiveWindowTitleText() As String
         ' ----- Get the title bar text of the active window
-        Dim WindowHandle As Integer, lTextLen As Integer, sWindowText As String, wT As Integer
+        Dim WindowHandle As Integer, lTextLen As Integer, sWindowText As String
 
         WindowHandle = GetForegroundWindow
         ' Adds one character for the terminating null that the ANSI GetWindowTextA call writes
         ' into the space-filled buffer.
         lTextLen = GetWindowTextLength(WindowHandle) + 1
         sWindowText = Space(lTextLen)
-        wT = GetWindowText(WindowHandle, sWindowText, lTextLen)
+        GetWindowText(WindowHandle, sWindowText, lTextLen)
         ' Removes the slot reserved for the null terminator.
         sWindowText = Left(sWindowText, lTextLen - 1)
 
