@@ -319,7 +319,7 @@ Public Class frmAppControlPanel
         End Try
     End Function
 
-    ' Set forground color
+    ' Set background color
     Private Sub SetButtonColor(ByVal BtnNr As Integer, ByVal ButtonColor As Color)
         ' Format pads the index to two digits, so 7 finds "btnApp07". An index outside 0 to 19
         ' finds nothing, and cmds(0) then throws.
